@@ -1,0 +1,13 @@
+CREATE TABLE FCC_EN (unique_system_identifier TEXT, call_sign TEXT, entity_name TEXT, first_name TEXT, mi TEXT, prefix TEXT, last_name TEXT, street_address TEXT, po_box TEXT, city TEXT, state TEXT, zip_code TEXT, county TEXT, frn TEXT, service TEXT);
+CREATE TABLE FCC_AM (unique_system_identifier TEXT, operator_class TEXT, previous_callsign TEXT);
+CREATE TABLE FCC_HD (unique_system_identifier TEXT, license_status TEXT, grant_date TEXT, expired_date TEXT, cancellation_date TEXT, effective_date TEXT, last_action_date TEXT);
+CREATE TABLE FCC_HS (unique_system_identifier TEXT, callsign TEXT, action_date TEXT, history_code TEXT);
+CREATE TABLE canada (callsign TEXT, first_name TEXT, surname TEXT, address_line TEXT, city TEXT, prov TEXT, postal_code TEXT, qual_a TEXT, qual_b TEXT, qual_c TEXT, qual_d TEXT, qual_e TEXT, club_name1 TEXT, club_name2 TEXT, club_address TEXT, club_city TEXT, club_prov TEXT, club_postal TEXT);
+CREATE INDEX idx_en_usi ON FCC_EN (unique_system_identifier);
+CREATE INDEX idx_en_call ON FCC_EN (call_sign);
+CREATE INDEX idx_en_frn ON FCC_EN (frn);
+CREATE INDEX idx_am_usi ON FCC_AM (unique_system_identifier);
+CREATE INDEX idx_am_prev ON FCC_AM (previous_callsign);
+CREATE INDEX idx_hd_usi ON FCC_HD (unique_system_identifier);
+CREATE INDEX idx_hs_usi ON FCC_HS (unique_system_identifier);
+CREATE INDEX idx_canada_call ON canada (callsign);
