@@ -33,6 +33,7 @@ Partial Public Class Form1
         Me.Top = AppSettings.Form1_Top
         Me.Left = AppSettings.Form1_Left
         Me.BackColor = AppSettings.BackColor
+        DistType = AppSettings.DisType
 
     End Sub
 
@@ -92,6 +93,7 @@ Partial Public Class Form1
 
         Dim setup As New frmSetup
         setup.ShowDialog(Me)
+        DistType = AppSettings.DisType
         ' The solar times are recomputed after the dialog closes, because they depend on the
         ' AppSettings latitude, longitude and isUTC.
         DoLocalSolar()
@@ -560,8 +562,10 @@ Partial Public Class Form1
             dtResult = Lookup(tempstring)
 
             ' One row is shown directly, and several rows fill the pick list. No rows leaves the
-            ' form as cleared by Lookup.
+            ' form as cleared by Lookup. A single wildcard match holds only call_sign, so its
+            ' full record is looked up.
             If (dtResult.Rows.Count = 1) Then
+                If Not dtResult.Columns.Contains("frn") Then dtResult = Lookup(dtResult.Rows(0).Item("call_sign").ToString)
 
                 If Display Then
                     If rbAmatuer.Checked Then

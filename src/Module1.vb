@@ -46,8 +46,8 @@ Module Module1
 
     Public Enum TDistType
         SM
-        KM
         NM
+        KM
     End Enum
     Public DistType As TDistType
     Public Const KMSM As Double = 0.621371192 'Kilometers to miles conversion factor

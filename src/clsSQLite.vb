@@ -54,11 +54,12 @@ Public Class clsSQLite
         Return Row
     End Function
 
-    Public Function ExecuteQuery(ByVal sql As String) As DataTable
+    Public Function ExecuteQuery(ByVal sql As String, ParamArray parameters() As SQLiteParameter) As DataTable
         Dim table As New DataTable
         Try
             Dim cmd As New SQLiteCommand(cnn)
             cmd.CommandText = sql
+            cmd.Parameters.AddRange(parameters)
             Dim reader As SQLiteDataReader = cmd.ExecuteReader()
             table.Load(reader)
             reader.Close()

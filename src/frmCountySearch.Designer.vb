@@ -238,6 +238,7 @@ Partial Class frmCountySearch
         Me.lbCounty.ItemHeight = 21
         Me.lbCounty.Location = New System.Drawing.Point(163, 87)
         Me.lbCounty.Name = "lbCounty"
+        Me.lbCounty.SelectionMode = System.Windows.Forms.SelectionMode.MultiExtended
         Me.lbCounty.Size = New System.Drawing.Size(370, 152)
         Me.lbCounty.TabIndex = 6
         '

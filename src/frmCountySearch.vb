@@ -71,6 +71,7 @@ Public Class frmCountySearch
                 End If
             End If
         ElseIf lbCounty.SelectedItems.Count > 1 Then
+            selstate = cboState.SelectedItem
             words = lbCounty.SelectedItems.Cast(Of String)().ToArray()
             strList = QuotedList(words)
             If rbAmat.Checked Then
@@ -93,6 +94,14 @@ Public Class frmCountySearch
         SetWidths()
         lblNumRecords.Text = results.Rows.Count.ToString
         dgv.Visible = True
+    End Sub
+
+    Private Sub btnExport_Click(sender As Object, e As EventArgs) Handles btnExport.Click
+        Using dlg As New SaveFileDialog With {.InitialDirectory = PublicFolder, .DefaultExt = ".csv", .Filter = "CSV Files|*.csv|All Files|*.*"}
+            If dlg.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
+            ExportToCSV(dgv, dlg.FileName)
+        End Using
+        MessageBox.Show(Me, "Export Complete", "")
     End Sub
 
     Private Function QuotedList(items As IEnumerable(Of String)) As String

@@ -62,6 +62,7 @@ Public Class frmDateSearch
     Private Sub btnSearch_Click(sender As Object, e As EventArgs) Handles btnSearch.Click
         Dim sql As String
         Dim state As String
+        Dim parameters() As System.Data.SQLite.SQLiteParameter = {}
         ' With no county selected, no search is run.
         If lbCounty.SelectedItems.Count = 0 Then Exit Sub
         ' A single county picked by name filters on state and county, with quotes doubled to keep
@@ -74,10 +75,14 @@ Public Class frmDateSearch
             Else
                 sql = "select [fcc_en].call_sign,[fcc_en].entity_name,[fcc_en].first_name,[fcc_en].mi,[fcc_en].last_name,[fcc_en].street_address,[fcc_en].po_box,[fcc_en].city,[fcc_en].county,[fcc_en].state,[fcc_en].zip_code,[fcc_hd].grant_date,[fcc_hd].expired_date,[fcc_hd].effective_date,[fcc_hd].last_action_date, [fcc_hs].history_code from fcc_en, fcc_hd,fcc_hs   where [fcc_en].unique_system_identifier=[fcc_hd].unique_system_identifier and [fcc_en].unique_system_identifier=[fcc_hs].unique_system_identifier and [fcc_hd].license_status='A' and [fcc_en].service = 'GMRS' and [fcc_en].state='" & Replace(state, "'", "''") & "' and [fcc_en].county='" & Replace(county, "'", "''") & "'"
             End If
-        ElseIf lbCounty.SelectedItems.Count > 1 And rbDistrict.Checked = True Then
+        ElseIf lbCounty.SelectedItems.Count = 1 And rbDistrict.Checked = True Then
             Dim county As String = lbCounty.SelectedItem
+            state = cboState.SelectedItem
             Dim fileData() As String = IO.File.ReadAllLines(Module1.DistrictFolder & state & "\" & county)
             Dim sData As String = String.Join(",", fileData)
+            ' The district file's counties, one a line, limit the search within the state.
+            sql = If(rbAmat.Checked, sql1, sql11) & " and [fcc_en].state=@state and instr(',' || @counties || ',', ',' || [fcc_en].county || ',') > 0"
+            parameters = {New System.Data.SQLite.SQLiteParameter("@state", state), New System.Data.SQLite.SQLiteParameter("@counties", sData)}
         End If
         ' Dates are formatted as yyyy-MM-dd, so the time of day is dropped and BETWEEN includes
         ' both end days.
@@ -96,7 +101,7 @@ Public Class frmDateSearch
         Dim frm As New frmResultsTable
         ' The results form is disposed even if Execute throws.
         Try
-            frm.Execute(Me, sql)
+            frm.Execute(Me, sql, parameters)
         Finally
             frm.Dispose()
         End Try

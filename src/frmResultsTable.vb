@@ -3,11 +3,11 @@ Public Class frmResultsTable
         Me.BackColor = AppSettings.BackColor
     End Sub
 
-    Public Function Execute(frm As Form, sql As String) As DialogResult
+    Public Function Execute(frm As Form, sql As String, ParamArray parameters() As System.Data.SQLite.SQLiteParameter) As DialogResult
 
         frm.Cursor = Cursors.WaitCursor
 
-        Dim tbl = fccdata.ExecuteQuery(sql)
+        Dim tbl = fccdata.ExecuteQuery(sql, parameters)
         Me.dgv.DataSource = tbl
 
         ' Counts the table, not the grid, so the grid's blank new row is left out.

@@ -3,6 +3,8 @@
 # stubs/: a display with a window manager when none is given, Mono's path mapping, the registry
 # value, and the server stand-in with the program's own host names mapped to 127.0.0.1 for the
 # program's process only. Extra arguments run instead of the program (the tests use this).
+# CALLSEARCH_PUBLISHED_VERSION sets the version the update stand-in publishes (the file named by
+# CALLSEARCH_VERSION_FILE, which can be changed while it runs).
 set -u
 stubs=$(cd "$(dirname "$0")" && pwd)
 run=$(mktemp -d)
@@ -19,7 +21,9 @@ openssl req -x509 -newkey rsa:2048 -nodes -days 2 -subj /CN=callsearch-stand-in 
     -addext "subjectAltName=$(printf 'DNS:%s,' $names | sed 's/,$//')" \
     -keyout "$run/key.pem" -out "$run/cert.pem" >/dev/null 2>&1
 cert-sync --quiet --user "$run/cert.pem" >/dev/null
-python3 "$stubs/servers/server.py" "$run/cert.pem" "$run/key.pem" & pids+=($!)
+export CALLSEARCH_VERSION_FILE="$run/version"
+echo "${CALLSEARCH_PUBLISHED_VERSION:-1.0.0.0}" > "$CALLSEARCH_VERSION_FILE"
+python3 "$stubs/servers/server.py" "$run/cert.pem" "$run/key.pem" "$CALLSEARCH_VERSION_FILE" & pids+=($!)
 { cat /etc/hosts; echo "127.0.0.1 $names"; } > "$run/hosts"
 sleep 1
 [ $# -gt 0 ] || set -- mono CallSearch.exe

@@ -3,8 +3,8 @@ apc-cap.ic.gc.ca (amateur.zip) and www.updates.example / updates.example (callse
 callsearch_setup.exe). Serves on 127.0.0.1, over http (port 80) and https (port 443), archives
 built at start from the sample record files beside this script.
 
-usage: server.py CERT KEY [HTTP_PORT HTTPS_PORT]
-The published version is CALLSEARCH_PUBLISHED_VERSION (default 1.0.0.0, the program's own).
+usage: server.py CERT KEY VERSION_FILE [HTTP_PORT HTTPS_PORT]
+The published version is read from VERSION_FILE at each request, so it can be changed for a try.
 """
 import io, os, ssl, sys, threading, zipfile
 from http.server import BaseHTTPRequestHandler, ThreadingHTTPServer
@@ -29,14 +29,14 @@ FILES = {
     "/download/pub/uls/complete/l_amat.zip": archive("uls/amat", ["AM.dat", "EN.dat", "HD.dat", "HS.dat"], True),
     "/download/pub/uls/complete/l_gmrs.zip": archive("uls/gmrs", ["EN.dat", "HD.dat", "HS.dat"], True),
     "/datafiles/amateur.zip": archive("ised", ["amateur.txt"]),
-    "/files/callsearch.version": os.environ.get("CALLSEARCH_PUBLISHED_VERSION", "1.0.0.0").encode(),
     "/files/callsearch_setup.exe": b"CallSearch installer stand-in\r\n",
 }
 
 
 class Handler(BaseHTTPRequestHandler):
     def do_GET(self):
-        body = FILES.get(self.path.split("?")[0])
+        path = self.path.split("?")[0]
+        body = open(sys.argv[3], "rb").read() if path == "/files/callsearch.version" else FILES.get(path)
         if body is None:
             self.send_error(404)
             return
@@ -52,7 +52,7 @@ class Handler(BaseHTTPRequestHandler):
 
 def main():
     cert, key = sys.argv[1], sys.argv[2]
-    http_port, https_port = (int(p) for p in (sys.argv[3:5] or (80, 443)))
+    http_port, https_port = (int(p) for p in (sys.argv[4:6] or (80, 443)))
     plain = ThreadingHTTPServer(("127.0.0.1", http_port), Handler)
     secure = ThreadingHTTPServer(("127.0.0.1", https_port), Handler)
     ctx = ssl.SSLContext(ssl.PROTOCOL_TLS_SERVER)

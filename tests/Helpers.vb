@@ -1,0 +1,123 @@
+Imports System.Runtime.ExceptionServices
+Imports CallSearch
+
+''' <summary>
+''' Runs every test on one UI thread with its own message loop, points the program's data folder
+''' at a temporary one, and answers the dialogs the program opens.
+''' </summary>
+Public Module Helpers
+    Private ui As Form
+    Private mainForm As Form1
+    Public ReadOnly Stubs As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../stubs"))
+    Public ReadOnly Messages As New List(Of String)
+
+    Public Sub OnUi(body As Action)
+        If ui Is Nothing Then
+            Dim ready As New Threading.ManualResetEvent(False)
+            Dim t As New Threading.Thread(Sub()
+                                              ui = New Form
+                                              Dim h = ui.Handle
+                                              ready.Set()
+                                              Application.Run()
+                                          End Sub)
+            t.SetApartmentState(Threading.ApartmentState.STA)
+            t.IsBackground = True
+            t.Start()
+            ready.WaitOne()
+        End If
+        Dim err As ExceptionDispatchInfo = Nothing
+        ui.Invoke(Sub()
+                      Try
+                          body()
+                      Catch ex As Exception
+                          err = ExceptionDispatchInfo.Capture(ex)
+                      End Try
+                  End Sub)
+        If err IsNot Nothing Then err.Throw()
+    End Sub
+
+    ''' <summary>A fresh, empty data folder for the program, as PublicFolder and the names built on it.</summary>
+    Public Function NewHome() As String
+        Dim home As String = Path.Combine(Path.GetTempPath(), "callsearch-test-" & Guid.NewGuid.ToString("N")) & "/"
+        PublicFolder = home
+        iniFileName = home & "CallSearch.cfg"
+        ini = New IniFiles(iniFileName)
+        fccdata_name = home & "FCCdata.db"
+        postal_name = home & "postal.db"
+        DistrictFolder = home & "Districts\"
+        Return home
+    End Function
+
+    ''' <summary>
+    ''' The main window after its first start on the stand-in servers (downloads and loads), made
+    ''' once and shared: the later tests look up and search its data.
+    ''' </summary>
+    Public Function Main() As Form1
+        If mainForm Is Nothing Then
+            NewHome()
+            StateList.Clear()
+            mainForm = New Form1
+            mainForm.Show()
+            WaitFor(Function() mainForm.lblSunRise.Text.Contains("/"), 120)
+        End If
+        Return mainForm
+    End Function
+
+    Public Sub WaitFor(done As Func(Of Boolean), Optional seconds As Integer = 20)
+        Dim stopAt As Date = Now.AddSeconds(seconds)
+        Do Until done()
+            If Now > stopAt Then Throw New TimeoutException("gave up waiting")
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+    End Sub
+
+    ''' <summary>Calls one of the program's private members, such as an event handler.</summary>
+    Public Function CallPrivate(target As Object, name As String, ParamArray args() As Object) As Object
+        Try
+            Return target.GetType().GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(target, args)
+        Catch ex As Reflection.TargetInvocationException
+            ExceptionDispatchInfo.Capture(ex.InnerException).Throw()
+            Return Nothing
+        End Try
+    End Function
+
+    Public Sub Click(target As Object, handler As String)
+        CallPrivate(target, handler, target, EventArgs.Empty)
+    End Sub
+
+    ''' <summary>
+    ''' The next time a form of type T opens, act runs on it (the answer a user would give).
+    ''' Message boxes that open meanwhile are closed with their text kept in Messages.
+    ''' </summary>
+    Public Sub Answer(Of T As Form)(act As Action(Of T))
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                                       If TypeOf f Is T AndAlso f.Visible Then
+                                           timer.Stop()
+                                           act(DirectCast(f, T))
+                                           Return
+                                       End If
+                                   Next
+                               End Sub
+        timer.Start()
+    End Sub
+
+    ''' <summary>Closes each message box as it opens, keeping its caption and text in Messages.</summary>
+    Public Sub CloseMessageBoxes()
+        Static timer As Timer
+        If timer IsNot Nothing Then Return
+        timer = New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                                       If f.GetType.Name = "MessageBoxForm" Then
+                                           Dim text = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                                           Messages.Add(f.Text & ": " & If(text Is Nothing, "", CStr(text.GetValue(f))))
+                                           f.Close()
+                                       End If
+                                   Next
+                               End Sub
+        timer.Start()
+    End Sub
+End Module
