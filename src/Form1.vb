@@ -30,6 +30,8 @@ Partial Public Class Form1
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
+        ' The saved position wins over the designer's CenterScreen, as it does on Windows.
+        Me.StartPosition = FormStartPosition.Manual
         Me.Top = AppSettings.Form1_Top
         Me.Left = AppSettings.Form1_Left
         Me.BackColor = AppSettings.BackColor

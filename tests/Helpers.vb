@@ -1,5 +1,3 @@
-Imports System.Runtime.ExceptionServices
-Imports CallSearch
 
 ''' <summary>
 ''' Runs every test on one UI thread with its own message loop, points the program's data folder
@@ -58,6 +56,7 @@ Public Module Helpers
             StateList.Clear()
             mainForm = New Form1
             mainForm.Show()
+            CloseMessageBoxes()
             WaitFor(Function() mainForm.lblSunRise.Text.Contains("/"), 120)
         End If
         Return mainForm
