@@ -344,23 +344,28 @@ Partial Public Class Form1
 
     Private Sub ClearResults()
 
-        For Each ctrl As Control In TabUSA.Controls
-            If TypeOf ctrl Is TextBox Then ctrl.Text = ""
-        Next
+        ClearTextBoxes(TabUSA)
 
         lblOtherCall.Text = ""
         lblOtherCall.Visible = False
         edOtherCall.Visible = False
 
-        For Each ctrl As Control In TabCDN.Controls
-            If TypeOf ctrl Is TextBox Then ctrl.Text = ""
-        Next
+        ClearTextBoxes(TabCDN)
 
         cboResults.Items.Clear()
         cboResults.SelectedIndex = -1
         cboResults.Visible = False
 
         edSearch.Clear()
+
+    End Sub
+
+    ' The text boxes stand inside the pages' layout panels, so the search goes down through them.
+    Private Sub ClearTextBoxes(parent As Control)
+
+        For Each ctrl As Control In parent.Controls
+            If TypeOf ctrl Is TextBox Then ctrl.Text = "" Else ClearTextBoxes(ctrl)
+        Next
 
     End Sub
 
