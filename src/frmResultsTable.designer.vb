@@ -97,7 +97,6 @@ Partial Class frmResultsTable
         '
         'dgv
         '
-        Me.dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.dgv.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.TableLayoutPanel1.SetColumnSpan(Me.dgv, 4)
         Me.dgv.Dock = System.Windows.Forms.DockStyle.Fill

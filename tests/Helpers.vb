@@ -89,11 +89,11 @@ Public Module Helpers
     ''' The next time a form of type T opens, act runs on it (the answer a user would give).
     ''' Message boxes that open meanwhile are closed with their text kept in Messages.
     ''' </summary>
-    Public Sub Answer(Of T As Form)(act As Action(Of T))
+    Public Sub Answer(Of T As Form)(act As Action(Of T), Optional caption As String = Nothing)
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick, Sub()
                                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-                                       If TypeOf f Is T AndAlso f.Visible Then
+                                       If TypeOf f Is T AndAlso f.Visible AndAlso (caption Is Nothing OrElse f.Text = caption) Then
                                            timer.Stop()
                                            act(DirectCast(f, T))
                                            Return
@@ -101,6 +101,14 @@ Public Module Helpers
                                    Next
                                End Sub
         timer.Start()
+    End Sub
+
+    ''' <summary>Answers the next dialog with that caption (an input box, a file dialog) with text.</summary>
+    Public Sub AnswerText(caption As String, text As String)
+        Answer(Of Form)(Sub(d)
+                            d.Controls.OfType(Of Control).First(Function(c) TypeOf c Is TextBox OrElse (TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown)).Text = text
+                            d.Controls.OfType(Of Button).First(Function(b) b.Text = "OK" OrElse b.Text = "Save").PerformClick()
+                        End Sub, caption)
     End Sub
 
     ''' <summary>Closes each message box as it opens, keeping its caption and text in Messages.</summary>

@@ -87,7 +87,7 @@ Public Class LookupTests
                  Assert.Equal("Distance (SM)|2047", f.lblDistance_cdn.Text & "|" & f.cdnedDistance.Text)
                  Assert.Matches("^\d\d/\d\d/\d{4} \d\d:\d\d$", f.cdnedSunset.Text)
                  Search("VA3ABC")
-                 Assert.Equal("John|Doe|Toronto|ON|M5V 3L9|A| |D", String.Join("|", f.cdnedFirstName.Text, f.cdnedSurname.Text, f.cdnedCity.Text, f.cdnedProv.Text, f.cdnedPostal.Text, f.cdnedqual_a.Text, f.cdnedqual_b.Text, f.cdnedqual_d.Text))
+                 Assert.Equal("John|Doe|Toronto|ON|M5V 3L9|A| |D| ", String.Join("|", f.cdnedFirstName.Text, f.cdnedSurname.Text, f.cdnedCity.Text, f.cdnedProv.Text, f.cdnedPostal.Text, f.cdnedqual_a.Text, f.cdnedqual_b.Text, f.cdnedqual_c.Text, f.cdnedqual_d.Text))
                  Assert.Equal("", f.cdnedClubName.Text)
              End Sub)
     End Sub
