@@ -6,7 +6,6 @@
 Public Module Helpers
     Private ui As Form
     Private mainForm As Form1
-    Public ReadOnly Stubs As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../stubs"))
     Public ReadOnly Messages As New List(Of String)
 
     Public Sub OnUi(body As Action)
