@@ -468,6 +468,8 @@ Partial Public Class Form1
 
     Private Function LookupCDN(ByVal callsign As String) As DataTable
 
+        ' As in Lookup, the previous record (a club block too) is cleared first.
+        ClearResults()
         Dim strsql As String
 
         strsql = "select * from canada where callsign='" & callsign.Replace("'", "''") & "'"
