@@ -503,8 +503,8 @@ Partial Class Form1
         Me.layoutSolar.Location = New System.Drawing.Point(4, 27)
         Me.layoutSolar.Name = "layoutSolar"
         Me.layoutSolar.RowCount = 2
-        Me.layoutSolar.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 54.0!))
-        Me.layoutSolar.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 46.0!))
+        Me.layoutSolar.RowStyles.Add(New System.Windows.Forms.RowStyle())
+        Me.layoutSolar.RowStyles.Add(New System.Windows.Forms.RowStyle())
         Me.layoutSolar.Size = New System.Drawing.Size(568, 50)
         Me.layoutSolar.TabIndex = 0
         '

@@ -456,7 +456,7 @@ Partial Public Class Form1
                 Else
                     ClearResults()
                     MessageBox.Show(Me, "No Records found for " + callsign, "Lookup Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                    Return athackdata
+                    Return New DataTable
 
                 End If
 

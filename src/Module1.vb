@@ -101,7 +101,8 @@ Module Module1
         Dim csvLines As New List(Of String)
         csvLines.Add(String.Join(",", headers))
         For Each row In rows
-            csvLines.Add(String.Join(",", row))
+            ' A value holding a comma or a double quote goes in double quotes, its quotes doubled.
+            csvLines.Add(String.Join(",", row.Select(Function(v) If(v.Contains(",") Or v.Contains(""""), """" & v.Replace("""", """""") & """", v))))
         Next
         File.WriteAllLines(filename, csvLines.ToArray)
     End Sub
