@@ -16,7 +16,7 @@ if [ -z "${DISPLAY:-}" ]; then
     sleep 1
     openbox >/dev/null 2>&1 & pids+=($!)
 fi
-names="data.fcc.gov apc-cap.ic.gc.ca www.updates.example updates.example"
+names="data.fcc.gov apc-cap.ic.gc.ca www.updates.example"
 openssl req -x509 -newkey rsa:2048 -nodes -days 2 -subj "/CN=callsearch-stand-in-$(date +%s%N)" \
     -addext "subjectAltName=$(printf 'DNS:%s,' $names | sed 's/,$//')" \
     -keyout "$run/key.pem" -out "$run/cert.pem" >/dev/null 2>&1

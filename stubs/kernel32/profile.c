@@ -2,7 +2,8 @@
  * GetPrivateProfileIntA, WritePrivateProfileStringA) that IniFiles declares. Built as
  * libkernel32.so beside CallSearch.exe and reached through the dllmap in CallSearch.exe.config.
  * The file is INI text; sections and keys match without regard to case; a missing file or key
- * gives the default. Writes go straight to the file, so the flush call (all null) does nothing. */
+ * gives the default. Writes go straight to the file, so the flush call (all null) does nothing.
+ * As on Windows, a '\' in the file's name is a path separator. */
 #include <ctype.h>
 #include <stdio.h>
 #include <stdlib.h>
@@ -12,9 +13,19 @@
 #define MAXLINES 4096
 #define LINELEN 1024
 
+/* Opens the file with each '\' of its name taken as '/'. */
+static FILE *open_file(const char *file, const char *mode)
+{
+    char name[4096], *p;
+    snprintf(name, sizeof name, "%s", file);
+    for (p = name; (p = strchr(p, '\\')) != NULL; p++)
+        *p = '/';
+    return fopen(name, mode);
+}
+
 static int load(const char *file, char lines[][LINELEN])
 {
-    FILE *f = fopen(file, "r");
+    FILE *f = open_file(file, "r");
     int n = 0;
     if (!f)
         return 0;
@@ -134,7 +145,7 @@ int WritePrivateProfileStringA(const char *section, const char *key, const char 
         i = last + 1;
     }
     snprintf(lines[i], LINELEN, "%s=%s", key, value);
-    f = fopen(file, "w");
+    f = open_file(file, "w");
     if (!f)
         return 0;
     for (last = 0; last < n; last++)

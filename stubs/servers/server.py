@@ -1,7 +1,7 @@
 """Stand-in for the servers CallSearch downloads from: data.fcc.gov (l_amat.zip, l_gmrs.zip),
-apc-cap.ic.gc.ca (amateur.zip) and www.updates.example / updates.example (callsearch.version,
-callsearch_setup.exe). Serves on 127.0.0.1, over http (port 80) and https (port 443), archives
-built at start from the sample record files beside this script.
+apc-cap.ic.gc.ca (amateur.zip) and www.updates.example (callsearch.version). Serves on
+127.0.0.1, over http (port 80) and https (port 443), archives built at start from the sample
+record files beside this script.
 
 usage: server.py CERT KEY VERSION_FILE [HTTP_PORT HTTPS_PORT]
 The published version is read from VERSION_FILE at each request, so it can be changed for a try.
@@ -29,7 +29,6 @@ FILES = {
     "/download/pub/uls/complete/l_amat.zip": archive("uls/amat", ["AM.dat", "EN.dat", "HD.dat", "HS.dat"], True),
     "/download/pub/uls/complete/l_gmrs.zip": archive("uls/gmrs", ["EN.dat", "HD.dat", "HS.dat"], True),
     "/datafiles/amateur.zip": archive("ised", ["amateur.txt"]),
-    "/files/callsearch_setup.exe": b"CallSearch installer stand-in\r\n",
 }
 
 
