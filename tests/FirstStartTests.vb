@@ -67,7 +67,6 @@ Public Class FirstStartTests
                  Try
                      For Each published In {"1.0.0.1", "1.0.0.0", "0.9.9.9"}
                          File.WriteAllText(versionFile, published)
-                         StateList.Clear()
                          Click(f, "Timer2_Tick")
                          Assert.Equal(published = "1.0.0.1", f.lblUpdate.Visible)
                      Next

@@ -21,6 +21,12 @@ Public Module Helpers
             t.IsBackground = True
             t.Start()
             ready.WaitOne()
+            ' The windows close and the loop ends before the runner unloads the tests, so no
+            ' paint is cut off part way through.
+            AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
+                                                                 ui.Invoke(New Action(AddressOf Application.ExitThread))
+                                                                 t.Join()
+                                                             End Sub
         End If
         Dim err As ExceptionDispatchInfo = Nothing
         ui.Invoke(Sub()
@@ -52,7 +58,6 @@ Public Module Helpers
     Public Function Main() As Form1
         If mainForm Is Nothing Then
             NewHome()
-            StateList.Clear()
             mainForm = New Form1
             mainForm.Show()
             CloseMessageBoxes()

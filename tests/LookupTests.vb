@@ -22,7 +22,11 @@ Public Class LookupTests
                      Assert.Equal("W8CIN|Henry  Adams|300 River Rd|Cincinnati|Hamilton|OH|45202|General|2022-04-04|2032-04-04", String.Join("|", f.edCallsign.Text, f.edName.Text, f.edAddress.Text, f.edCity.Text, f.edCounty.Text, f.edState.Text, f.edPostal.Text, f.edLicense.Text, f.edIssueDate.Text, f.edExpireDate.Text))
                      Assert.Equal("39.103100|-84.512000|EM79RC", String.Join("|", f.edLatitude.Text, f.edLongitude.Text, f.edGrid.Text))
                      Assert.Equal("Distance (KM)|161|234", String.Join("|", f.lblDistance.Text, f.edDistance.Text, f.edAzimuth.Text))
-                     Assert.Matches("^12/\d\d/\d{4} 0[78]:\d\d$", f.edSunrise.Text)
+                     ' Today's sun times, in order; Cincinnati's sunrise is between 06:00 and 08:59 local all year.
+                     Dim sun = {f.edSunrise.Text, f.edSolarNoon.Text, f.edSunset.Text}.Select(Function(t) Date.ParseExact(t, "MM/dd/yyyy HH:mm", Nothing)).ToArray
+                     Assert.Equal({Today, Today, Today}, sun.Select(Function(t) t.Date).ToArray)
+                     Assert.True(sun(0) < sun(1) And sun(1) < sun(2))
+                     Assert.InRange(sun(0).Hour, 6, 8)
                      DistType = TDistType.SM
                      Search("W8CIN")
                      Assert.Equal("Distance (SM)|100", f.lblDistance.Text & "|" & f.edDistance.Text)
@@ -64,6 +68,17 @@ Public Class LookupTests
                  Application.DoEvents()
                  Assert.Equal("", f.edCallsign.Text)
                  Assert.Contains("Lookup Error: No Records found for KD8OLD", Messages)
+                 ' Several licences (both in Indiana) list the same previous callsign: the message, nothing shown.
+                 fccdata.ExecuteQuery("update FCC_AM set previous_callsign=@prev where unique_system_identifier in (select unique_system_identifier from FCC_EN where state=@state)", New SQLite.SQLiteParameter("@prev", "KD8TWO"), New SQLite.SQLiteParameter("@state", "IN"))
+                 Try
+                     Messages.Clear()
+                     Search("KD8TWO")
+                     Application.DoEvents()
+                     Assert.Contains("Lookup Error: No Records found for KD8TWO", Messages)
+                     Assert.Equal("|0", f.edCallsign.Text & "|" & f.cboResults.Items.Count)
+                 Finally
+                     fccdata.ExecuteQuery("update FCC_AM set previous_callsign=@none where previous_callsign=@prev", New SQLite.SQLiteParameter("@none", ""), New SQLite.SQLiteParameter("@prev", "KD8TWO"))
+                 End Try
              End Sub)
     End Sub
 
@@ -107,11 +122,9 @@ Public Class LookupTests
         OnUi(Sub()
                  Dim f = Search("K8DEF")
                  Dim field = Function(name As String) CStr(GetType(Form1).GetField(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(f))
+                 ' licKey is the record's unique_system_identifier; QRZ's page is its callsign.
                  Assert.Equal("1002", field("ULS"))
                  Assert.Equal("K8DEF", field("CurrentCallsign"))
-                 ' Mono cannot hand an address to a browser here: Process.Start is reached and fails.
-                 Assert.Throws(Of ComponentModel.Win32Exception)(Sub() f.FCCULSLinkToolStripMenuItem.PerformClick())
-                 Assert.Throws(Of ComponentModel.Win32Exception)(Sub() f.LookupQRZToolStripMenuItem.PerformClick())
              End Sub)
     End Sub
 

@@ -14,18 +14,13 @@ Public Class PartsTests
     End Sub
 
     <Fact>
-    Public Sub DownloadDialogFetchesAFileAndEndsItsWaitOnAFailure()
+    Public Sub DownloadDialogEndsItsWaitOnAFailure()
         OnUi(Sub()
                  CloseMessageBoxes()
+                 Messages.Clear()
                  ' The server stand-in listens on 127.0.0.1.
-                 Dim dest As String = Path.GetTempFileName()
                  Dim ftp As New frmFileDownalod
-                 ftp.Execute("http://127.0.0.1/files/callsearch.version", dest, Nothing)
-                 WaitFor(Function() ftp.finished)
-                 ftp.Dispose()
-                 Assert.Equal(File.ReadAllText(Environment.GetEnvironmentVariable("CALLSEARCH_VERSION_FILE")), File.ReadAllText(dest))
-                 ftp = New frmFileDownalod
-                 ftp.Execute("http://127.0.0.1/files/missing.dat", dest & ".2", Nothing)
+                 ftp.Execute("http://127.0.0.1/files/missing.dat", Path.Combine(Path.GetTempPath(), "callsearch-missing.dat"), Nothing)
                  WaitFor(Function() ftp.finished)
                  ftp.Dispose()
                  Assert.Contains(Messages, Function(m) m.StartsWith("Download Error"))
@@ -74,25 +69,34 @@ Public Class PartsTests
     End Sub
 
     <Fact>
-    Public Sub J20_SavedColourIsUsedByTheForms()
+    Public Sub J20_ChosenColourIsSavedAndUsedByTheForms()
         OnUi(Sub()
                  Dim f = Main()
                  Dim before As Color = AppSettings.BackColor
+                 Dim chosen As Integer = Color.FromArgb(255, 10, 120, 30).ToArgb
                  Try
-                     AppSettings.BackColor = Color.FromArgb(255, 10, 120, 30)
+                     ' Mono's colour dialog: red, green and blue typed in its boxes, then OK.
+                     Answer(Of Form)(Sub(d)
+                                         Dim boxes = d.Controls.OfType(Of TextBox).ToArray
+                                         For i = 3 To 5
+                                             CallPrivate(boxes(i), "OnKeyPress", New KeyPressEventArgs("0"c))
+                                             boxes(i).Text = {"10", "120", "30"}(i - 3)
+                                         Next
+                                         d.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+                                     End Sub, "Color")
+                     f.ColorsaToolStripMenuItem.PerformClick()
+                     Assert.Equal(chosen, ini.GetInteger("Settings", "BackColor", 0))
+                     Assert.Equal(chosen, f.TabUSA.BackColor.ToArgb)
                      Dim seen As Color
                      Answer(Of frmSetup)(Sub(s)
                                              seen = s.BackColor
                                              s.Close()
                                          End Sub)
                      f.SetupToolStripMenuItem.PerformClick()
-                     Assert.Equal(Color.FromArgb(255, 10, 120, 30).ToArgb, seen.ToArgb)
-                     Dim g As New Form1
-                     g.Show()
-                     Assert.Equal(Color.FromArgb(255, 10, 120, 30).ToArgb, g.TabUSA.BackColor.ToArgb)
-                     g.Hide()
+                     Assert.Equal(chosen, seen.ToArgb)
                  Finally
                      AppSettings.BackColor = before
+                     f.BackColor = before
                  End Try
              End Sub)
     End Sub

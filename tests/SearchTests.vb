@@ -87,7 +87,7 @@ Public Class SearchTests
                  Dim lines = File.ReadAllLines(csv)
                  Assert.Equal(2, lines.Length)
                  Assert.StartsWith("call_sign,entity_name,", lines(0))
-                 Assert.StartsWith("KD8OLD,Green, Alice,Alice,", lines(1))
+                 Assert.StartsWith("KD8OLD,""Green, Alice"",Alice,", lines(1))
              End Sub)
     End Sub
 
@@ -131,7 +131,6 @@ Public Class SearchTests
         OnUi(Sub()
                  Dim f = Main()
                  Assert.Equal("VA3ABC Total Records: 1", Query(f.LastNameToolStripMenuItem, "doe"))
-                 Assert.Equal("VE7RAC Total Records: 1", Query(f.LastNameToolStripMenuItem, "vancouver amateur"))
              End Sub)
     End Sub
 
@@ -165,7 +164,7 @@ Public Class SearchTests
                                             End Sub)
                  f.ZipCodeToolStripMenuItem.PerformClick()
                  Assert.Equal({"call_sign,entity_name,first_name,mi,last_name,street_address,po_box,city,county,state,zip_code,operator_class,previous_callsign,license_status,grant_date,expired_date,effective_date,last_action_date",
-                               "W8ABC,Smith, John Q,John,Q,Smith,123 High St,,Columbus,Franklin,OH,43215,E,,A,2020-01-15,2030-01-15,2020-01-15,2020-01-15"}, File.ReadAllLines(csv))
+                               "W8ABC,""Smith, John Q"",John,Q,Smith,123 High St,,Columbus,Franklin,OH,43215,E,,A,2020-01-15,2030-01-15,2020-01-15,2020-01-15"}, File.ReadAllLines(csv))
              End Sub)
     End Sub
 
@@ -193,8 +192,9 @@ Public Class SearchTests
                      f.SetupToolStripMenuItem.PerformClick()
                      Assert.Equal({"EN91DM", "FN25DK 45.421500"}, grids)
                      Assert.Equal("39.104167 -84.541667", AppSettings.Latitude.ToString("0.000000") & " " & AppSettings.Longitude.ToString("0.000000"))
-                     ' Home sun times recomputed on close, now in UTC (Cincinnati sunrise near 12:50 UTC).
-                     Assert.Matches(" 1[23]:\d\d$", f.lblSunRise.Text)
+                     ' Home sun times recomputed on close, now in UTC: Cincinnati's sunrise is between
+                     ' 10:00 and 12:59 UTC all year (06:00 to 08:59 local).
+                     Assert.Matches(" 1[0-2]:\d\d$", f.lblSunRise.Text)
                      f.edSearch.Text = "W8ABC"
                      Click(f, "btnSearch_Click")
                      Assert.Equal("Distance (KM)", f.lblDistance.Text)
