@@ -95,6 +95,7 @@ Partial Public Class Form1
 
         Dim setup As New frmSetup
         setup.ShowDialog(Me)
+        setup.Dispose()
         DistType = AppSettings.DisType
         ' The solar times are recomputed after the dialog closes, because they depend on the
         ' AppSettings latitude, longitude and isUTC.

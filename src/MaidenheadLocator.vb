@@ -16,8 +16,8 @@ Public Class MaidenheadLocator
         ''' </summary>
         ''' <returns>I.e. "10.1N 15.2W"</returns>
         Public Overrides Function ToString() As String
-            Return ([Long].ToString(".") + If([Long] >= 0, "N", "S") + " " + _
-                    Lat.ToString(".") + If(Lat >= 0, "E", "W"))
+            Return (Lat.ToString(".") + If(Lat >= 0, "N", "S") + " " + _
+                    [Long].ToString(".") + If([Long] >= 0, "E", "W"))
         End Function
 
         ''' <summary>

@@ -101,8 +101,9 @@ Module Module1
         Dim csvLines As New List(Of String)
         csvLines.Add(String.Join(",", headers))
         For Each row In rows
-            ' A value holding a comma or a double quote goes in double quotes, its quotes doubled.
-            csvLines.Add(String.Join(",", row.Select(Function(v) If(v.Contains(",") Or v.Contains(""""), """" & v.Replace("""", """""") & """", v))))
+            ' A value holding a comma, a double quote or a line break goes in double quotes, its
+            ' quotes doubled.
+            csvLines.Add(String.Join(",", row.Select(Function(v) If(v.IndexOfAny({","c, """"c, ControlChars.Cr, ControlChars.Lf}) >= 0, """" & v.Replace("""", """""") & """", v))))
         Next
         File.WriteAllLines(filename, csvLines.ToArray)
     End Sub
@@ -184,7 +185,7 @@ Module Module1
             Case 19044
                 s = "Windows 10, Version 21H2"
             Case 19045
-                s = "Windows 10, Version 22H1"
+                s = "Windows 10, Version 22H2"
             Case 20348
                 s = "Windows Server 2022"
             Case 22000
@@ -199,20 +200,23 @@ Module Module1
 
     Function HKLM_GetString(ByVal path As String, ByVal key As String) As String
         Try
-            Dim rk As RegistryKey = Registry.LocalMachine.OpenSubKey(path)
-            If rk Is Nothing Then Return ""
-            Return CStr(rk.GetValue(key))
+            Using rk As RegistryKey = Registry.LocalMachine.OpenSubKey(path)
+                If rk Is Nothing Then Return ""
+                Return CStr(rk.GetValue(key))
+            End Using
         Catch
             Return ""
         End Try
     End Function
 
     Function GetURLAsString(url As String) As String
-        Dim client As New WebClient()
-        ServicePointManager.Expect100Continue = True
-        ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12
-        Dim reader As StreamReader = New StreamReader(client.OpenRead(url))
-        Return reader.ReadToEnd
+        Using client As New WebClient()
+            ServicePointManager.Expect100Continue = True
+            ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12
+            Using reader As StreamReader = New StreamReader(client.OpenRead(url))
+                Return reader.ReadToEnd
+            End Using
+        End Using
     End Function
 
 End Module

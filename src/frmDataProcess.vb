@@ -23,20 +23,28 @@ Public Class frmDataProcess
     ''' dialog open with no DialogResult.
     ''' </summary>
     Private Sub frmDataProcess_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
-        Select Case DataType
-            Case clsSQLite.TDataType.AMT_EN, clsSQLite.TDataType.GMRS_EN
-                ProcessEN(DataType)
-            Case clsSQLite.TDataType.AMT_AM
-                ProcessAM()
-            Case clsSQLite.TDataType.AMT_HD, clsSQLite.TDataType.GMRS_HD
-                ProcessHD(DataType)
-            Case clsSQLite.TDataType.AMT_HS, clsSQLite.TDataType.GMRS_HS
-                ProcessHS(DataType)
-            Case clsSQLite.TDataType.CDN
-                ProcessCDN()
-            Case clsSQLite.TDataType.ZIP
-                ProcessZIP()
-        End Select
+        Try
+            Select Case DataType
+                Case clsSQLite.TDataType.AMT_EN, clsSQLite.TDataType.GMRS_EN
+                    ProcessEN(DataType)
+                Case clsSQLite.TDataType.AMT_AM
+                    ProcessAM()
+                Case clsSQLite.TDataType.AMT_HD, clsSQLite.TDataType.GMRS_HD
+                    ProcessHD(DataType)
+                Case clsSQLite.TDataType.AMT_HS, clsSQLite.TDataType.GMRS_HS
+                    ProcessHS(DataType)
+                Case clsSQLite.TDataType.CDN
+                    ProcessCDN()
+                Case clsSQLite.TDataType.ZIP
+                    ProcessZIP()
+            End Select
+        Catch ex As Exception
+            ' A line that cannot be read ends the import: the file's rows are rolled back, so the
+            ' shared connection can begin the next import's transaction.
+            db.ExecuteNonQuery("Rollback")
+            MessageBox.Show(ex.Message & vbCrLf & Filename, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            DialogResult = DialogResult.Abort
+        End Try
     End Sub
 
     Private Sub ProcessHS(d As clsSQLite.TDataType)
@@ -185,7 +193,7 @@ Public Class frmDataProcess
             sql &= "'" & ary(1).Replace("'", "''") & "','" & ary(5).Replace("'", "''") & "','" & ary(15).Replace("'", "''") & "')"  'call, class, expiration
             db.ExecuteNonQuery(sql)
             count += 1
-            If count Mod 2000 Then pb1.Value = count
+            If count Mod 2000 = 0 Then pb1.Value = count
         Next
         lblCommit.Visible = True
         Application.DoEvents()
@@ -264,9 +272,11 @@ Public Class frmDataProcess
                 ary(9) = c.Substring(204, 1)
                 ary(10) = c.Substring(206, 1)
                 ary(11) = c.Substring(208, 1)
-                ' Longer lines carry the address block, which is read up to character 469. Shorter
-                ' lines store empty strings for those six columns.
+                ' Longer lines carry the address block, which is read up to character 469 (a line
+                ' trimmed short of that is padded with spaces). Shorter lines store empty strings
+                ' for those six columns.
                 If c.Length > 212 Then
+                    c = c.PadRight(469)
                     ary(12) = c.Substring(210, 70).Trim
                     ary(13) = c.Substring(281, 70).Trim
                     ary(14) = c.Substring(352, 70).Trim
@@ -320,7 +330,7 @@ Public Class frmDataProcess
             ' Quotes are removed before splitting, so a quoted field containing a comma becomes
             ' extra columns and shifts later indexes.
             cols = line.Replace("""", "").Split(",")
-            If cols.Count > 0 Then
+            If cols.Count > 6 Then
                 zip = cols(0).Replace("'", "''")
                 lat = cols(3)
                 ' lat and lon go into the SQL unquoted, so anything that is not an

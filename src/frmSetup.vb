@@ -43,11 +43,15 @@ Public Class frmSetup
 
     Private Sub btnGeo2Grid_Click(sender As Object, e As EventArgs) Handles btnGeo2Grid.Click
         Dim grid As String = edGrid.Text
-        ' The text boxes convert implicitly to numbers, so non-numeric text throws here.
-        grid = MaidenheadLocator.LatLongToLocator(New MaidenheadLocator.LatLong With {
-            .Lat = edLatitude.Text,
-            .Long = edLongitude.Text
-        })
+        ' The text boxes convert implicitly to numbers; non-numeric text is shown as an error.
+        Try
+            grid = MaidenheadLocator.LatLongToLocator(New MaidenheadLocator.LatLong With {
+                .Lat = edLatitude.Text,
+                .Long = edLongitude.Text
+            })
+        Catch ex As InvalidCastException
+            MessageBox.Show(Me, ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
         edGrid.Text = grid
     End Sub
 
@@ -77,6 +81,8 @@ Public Class frmSetup
                 edGrid.Text = grid
                 edLatitude.Text = ll.Lat.ToString("0.000000")
                 edLongitude.Text = ll.Long.ToString("0.000000")
+                AppSettings.Latitude = ll.Lat
+                AppSettings.Longitude = ll.Long
             Else
                 msg = "Geographical data for " & result.ToUpper & " was not found"
                 MessageBox.Show(Me, msg, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)

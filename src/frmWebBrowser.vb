@@ -6,6 +6,7 @@ Public Class frmWebBrowser
     Private vars() As String
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        vars = edURL.Text.Split("&"c)
         wb1.Navigate(edURL.Text)
     End Sub
 
@@ -37,7 +38,7 @@ Public Class frmWebBrowser
         wb1.Navigate(v)
     End Sub
 
-    Private Sub rbHybird_CheckedChanged(sender As Object, e As EventArgs) Handles rbHybird.CheckedChanged
+    Private Sub rbHybird_CheckedChanged(sender As Object, e As EventArgs) Handles rbHybird.Click
         vars(3) = "maptype=hybrid"
         Dim v As String = String.Join("&", vars)
         edURL.Text = v

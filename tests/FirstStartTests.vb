@@ -45,6 +45,25 @@ Public Class FirstStartTests
     End Sub
 
     <Fact>
+    Public Sub DataLoadRollsBackAFileWithALineCutShort()
+        OnUi(Sub()
+                 Dim f = Main()
+                 Messages.Clear()
+                 Dim bad As String = PublicFolder & "bad.dat"
+                 File.WriteAllLines(bad, {"HS|9999||W0BAD|01/15/2024|LIISS", "HS|9999"})
+                 Dim load As New frmDataProcess
+                 load.Execute(clsSQLite.TDataType.AMT_HS, bad, fccdata)
+                 Assert.Equal(DialogResult.Abort, load.ShowDialog(f))
+                 load.Dispose()
+                 Assert.Equal("0", fccdata.ExecuteScalar("select count(1) from FCC_HS where callsign='W0BAD'"))
+                 ' No transaction is left open for the next load.
+                 fccdata.ExecuteNonQuery("Begin Transaction")
+                 fccdata.ExecuteNonQuery("Rollback")
+                 Assert.Equal({"Error: Index was outside the bounds of the array." & vbCrLf & bad}, Messages)
+             End Sub)
+    End Sub
+
+    <Fact>
     Public Sub J24_UpdateDataKeepsABackupAndLoadsAgain()
         OnUi(Sub()
                  Dim f = Main()

@@ -14,6 +14,11 @@ Public Class PartsTests
     End Sub
 
     <Fact>
+    Public Sub LatLongPrintsLatitudeThenLongitude()
+        Assert.Equal("45N 10E", New MaidenheadLocator.LatLong With {.Lat = 45, .Long = 10}.ToString)
+    End Sub
+
+    <Fact>
     Public Sub DownloadDialogEndsItsWaitOnAFailure()
         OnUi(Sub()
                  CloseMessageBoxes()
@@ -110,7 +115,7 @@ Public Class PartsTests
                                          a.OKButton.PerformClick()
                                      End Sub)
                  Main().AboutToolStripMenuItem.PerformClick()
-                 Assert.Equal("CallSearch|Version 1.0.0.0|CallSearch Developers|Windows 10, Version 22H1 - Build 19045", shown)
+                 Assert.Equal("CallSearch|Version 1.0.0.0|CallSearch Developers|Windows 10, Version 22H2 - Build 19045", shown)
              End Sub)
     End Sub
 

@@ -173,24 +173,34 @@ Public Class SearchTests
         OnUi(Sub()
                  Dim f = Main()
                  Dim grids As New List(Of String)
+                 Messages.Clear()
                  Try
                      Answer(Of frmSetup)(Sub(s)
+                                             AnswerText("Request Postal Code", "k1a")
+                                             CallPrivate(s, "edGrid_KeyUp", s.edGrid, New KeyEventArgs(Keys.F3))
+                                             grids.Add(s.edGrid.Text & " " & s.edLatitude.Text & " " & AppSettings.Latitude.ToString("0.0000"))
+                                             ' Text that is no number: a message, the grid kept.
+                                             s.edLatitude.Text = "north"
+                                             Click(s, "btnGeo2Grid_Click")
+                                             grids.Add(s.edGrid.Text)
                                              s.edGrid.Text = "EM79RC"
                                              Click(s, "btnGrid2Geo_Click")
                                              s.edLatitude.Text = "41.5051"
                                              s.edLongitude.Text = "-81.6934"
                                              Click(s, "btnGeo2Grid_Click")
                                              grids.Add(s.edGrid.Text)
-                                             AnswerText("Request Postal Code", "k1a")
-                                             CallPrivate(s, "edGrid_KeyUp", s.edGrid, New KeyEventArgs(Keys.F3))
-                                             grids.Add(s.edGrid.Text & " " & s.edLatitude.Text)
                                              CallPrivate(s, "rbSM_Click", s.rbKM, EventArgs.Empty)
                                              s.cbUTC.Checked = True
                                              Click(s, "cbUTC_CheckedChanged")
                                              s.Close()
                                          End Sub)
                      f.SetupToolStripMenuItem.PerformClick()
-                     Assert.Equal({"EN91DM", "FN25DK 45.421500"}, grids)
+                     ' The closed Setup, owner of that message, is let go without touching its
+                     ' windows from the finalizer thread.
+                     GC.Collect()
+                     GC.WaitForPendingFinalizers()
+                     Assert.Equal({"FN25DK 45.421500 45.4215", "FN25DK", "EN91DM"}, grids)
+                     Assert.Contains(Messages, Function(m) m.StartsWith("Error: ") And m.Contains("north"))
                      Assert.Equal("39.104167 -84.541667", AppSettings.Latitude.ToString("0.000000") & " " & AppSettings.Longitude.ToString("0.000000"))
                      ' Home sun times recomputed on close, now in UTC: Cincinnati's sunrise is between
                      ' 10:00 and 12:59 UTC all year (06:00 to 08:59 local).
