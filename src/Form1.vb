@@ -278,16 +278,16 @@ Partial Public Class Form1
         Dim dest As String = PublicFolder & "l_amat.zip"
 
 
-        Dim ftp As New frmFileDownalod
-        ftp.Execute(url, dest, Me)
+        Dim download As New frmFileDownalod
+        download.Execute(url, dest, Me)
 
         ' This waits for the download while keeping the window responsive. The archive is not
         ' opened until finished is set.
-        Do While ftp.finished = False
+        Do While download.finished = False
             Application.DoEvents()
         Loop
 
-        ftp.Dispose()
+        download.Dispose()
 
         Dim AMAT As String = PublicFolder & "\AMAT"
         ' ZipFile.ExtractToDirectory throws an IOException if a file from the archive already
@@ -297,14 +297,14 @@ Partial Public Class Form1
         url = "https://data.fcc.gov/download/pub/uls/complete/l_gmrs.zip"
         dest = PublicFolder & "l_gmrs.zip"
 
-        ftp = New frmFileDownalod
-        ftp.Execute(url, dest, Me)
+        download = New frmFileDownalod
+        download.Execute(url, dest, Me)
 
-        Do While ftp.finished = False
+        Do While download.finished = False
             Application.DoEvents()
         Loop
 
-        ftp.Dispose()
+        download.Dispose()
 
         Dim GMRS As String = PublicFolder & "\GMRS"
         IO.Compression.ZipFile.ExtractToDirectory(dest, GMRS)
@@ -316,16 +316,16 @@ Partial Public Class Form1
         Dim url As String
         Dim dest As String
 
-        Dim ftp As New frmFileDownalod
+        Dim download As New frmFileDownalod
         url = "http://apc-cap.ic.gc.ca/datafiles/amateur.zip"
         dest = PublicFolder & "amateur.zip"
-        ftp.Execute(url, dest, Me)
+        download.Execute(url, dest, Me)
 
-        Do While ftp.finished = False
+        Do While download.finished = False
             Application.DoEvents()
         Loop
 
-        ftp.Dispose()
+        download.Dispose()
 
         Dim CADN As String = PublicFolder & "\CADN"
         IO.Compression.ZipFile.ExtractToDirectory(dest, CADN)
@@ -438,21 +438,21 @@ Partial Public Class Form1
 
             Else
 
-                Dim athackdata As DataTable
+                Dim previousData As DataTable
                 ' No active licence holds this callsign now, so look for a licence that lists it
                 ' as its previous callsign. Exactly one match is followed to its current record by
                 ' unique_system_identifier. No match, or several, shows the message.
                 Dim PrevSQL As String = "select * from FCC_AM where previous_callsign='" + callsign.Replace("'", "''") + "'"
-                athackdata = fccdata.ExecuteQuery(PrevSQL)
+                previousData = fccdata.ExecuteQuery(PrevSQL)
 
-                If athackdata.Rows.Count = 1 Then
+                If previousData.Rows.Count = 1 Then
 
                     Dim tempUID As String
-                    tempUID = athackdata.Rows(0).Item("unique_system_identifier").ToString
+                    tempUID = previousData.Rows(0).Item("unique_system_identifier").ToString
                     strsql = "select * from [fcc_en],[fcc_am],[fcc_hd] where [fcc_en].unique_system_identifier=[fcc_hd].unique_system_identifier and [fcc_en].unique_system_identifier=[fcc_am].unique_system_identifier and [fcc_hd].license_status='A' and [fcc_en].unique_system_identifier='" & tempUID & "'"
-                    athackdata = fccdata.ExecuteQuery(strsql)
+                    previousData = fccdata.ExecuteQuery(strsql)
 
-                    Return athackdata
+                    Return previousData
 
                 Else
                     ClearResults()

@@ -16,7 +16,7 @@ Module Module1
     Public Solar As New SunriseAndSunset
     Public StateList As New List(Of String)
     Public DistrictFolder As String = PublicFolder & "Districts\"
-    Public ZipUpdateFile As String = PublicFolder & "stal_update.csv"
+    Public ZipUpdateFile As String = PublicFolder & "postal_update.csv"
     Public Const Province As String = "('NL','AB','NS','PE','NB','QC','ON','MB','SK','BC','NU','NT','YT','AA','AP','AS','AE')"
     Public Const FieldList As String = "[fcc_en].call_sign,[fcc_en].entity_name,[fcc_en].first_name,[fcc_en].mi,[fcc_en].last_name,[fcc_en].street_address,[fcc_en].po_box,[fcc_en].city,[fcc_en].county,[fcc_en].state,[fcc_en].zip_code,[fcc_am].operator_class,[fcc_am].previous_callsign,[fcc_hd].license_status,[fcc_hd].grant_date,[fcc_hd].expired_date,[fcc_hd].effective_date,[fcc_hd].last_action_date from fcc_en, fcc_am, fcc_hd "
     Public Const FieldListA As String = "[fcc_en].call_sign,[fcc_en].entity_name,[fcc_en].first_name,[fcc_en].mi,[fcc_en].last_name,[fcc_en].street_address,[fcc_en].po_box,[fcc_en].city,[fcc_en].county,[fcc_en].state,[fcc_en].zip_code,[fcc_am].operator_class,[fcc_am].previous_callsign,[fcc_hd].license_status,[fcc_hd].grant_date,[fcc_hd].expired_date,[fcc_hd].effective_date,[fcc_hd].last_action_date, [fcc_hs].history_code from fcc_en, fcc_am, fcc_hd,fcc_hs "

@@ -42,16 +42,16 @@ Public Class clsSQLite
     End Sub
 
     Public Function ExecuteNonQuery(ByVal sql As String) As Integer
-        Dim Row As Integer
+        Dim rows As Integer
         Dim cmd As New SQLiteCommand(cnn)
         cmd.CommandText = sql
         Try
-            Row = cmd.ExecuteNonQuery()
+            rows = cmd.ExecuteNonQuery()
         Catch ex As Exception
             MessageBox.Show(ex.Message & vbCrLf & sql)
-            Row = 0
+            rows = 0
         End Try
-        Return Row
+        Return rows
     End Function
 
     Public Function ExecuteQuery(ByVal sql As String, ParamArray parameters() As SQLiteParameter) As DataTable
@@ -70,17 +70,17 @@ Public Class clsSQLite
     End Function
 
     Public Function ExecuteScalar(ByVal sql As String) As String
-        Dim query As String = ""
+        Dim result As String = ""
         Try
             Dim cmd As New SQLiteCommand(cnn)
             cmd.CommandText = sql
             ' A NULL value makes CStr throw, which lands in the Catch and returns "".
-            query = CStr(cmd.ExecuteScalar)
+            result = CStr(cmd.ExecuteScalar)
         Catch ex As Exception
             MessageBox.Show(ex.Message & vbCrLf & sql)
             Return ""
         End Try
-        Return query
+        Return result
     End Function
 
     Public Function GetColumnNames(ByVal table As String) As List(Of ColumnInfo)

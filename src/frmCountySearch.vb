@@ -38,7 +38,7 @@ Public Class frmCountySearch
     End Sub
 
     Private Sub btnSearch_Click(sender As Object, e As EventArgs) Handles btnSearch.Click
-        Dim symbols(), words() As String
+        Dim districtcounties(), selcounties() As String
         Dim strList As String
         Dim selstate As String
         Dim sql As String
@@ -51,19 +51,19 @@ Public Class frmCountySearch
         If lbCounty.SelectedItems.Count = 1 Then
             selstate = cboState.SelectedItem
             If rbName.Checked = True Then
-                Dim seldistrict As String = lbCounty.SelectedItem
+                Dim selcounty As String = lbCounty.SelectedItem
 
                 If rbAmat.Checked Then
-                    sql = sql4 & " and [fcc_en].state='" & Replace(selstate, "'", "''") & "' " & " and [fcc_en].county='" & Replace(seldistrict, "'", "''") & "'"
+                    sql = sql4 & " and [fcc_en].state='" & Replace(selstate, "'", "''") & "' " & " and [fcc_en].county='" & Replace(selcounty, "'", "''") & "'"
                 Else
-                    sql = sql41 & " and [fcc_en].state='" & Replace(selstate, "'", "''") & "' " & " and [fcc_en].county='" & Replace(seldistrict, "'", "''") & "'"
+                    sql = sql41 & " and [fcc_en].state='" & Replace(selstate, "'", "''") & "' " & " and [fcc_en].county='" & Replace(selcounty, "'", "''") & "'"
                 End If
             Else  'district
                 Dim seldistrict As String = lbCounty.SelectedItem
                 ' A district file holds one county name per line. Its file name is what the list
                 ' shows.
-                symbols = File.ReadAllLines(DistrictFolder & selstate & "\" & seldistrict)
-                strList = "" : strList = QuotedList(symbols)
+                districtcounties = File.ReadAllLines(DistrictFolder & selstate & "\" & seldistrict)
+                strList = "" : strList = QuotedList(districtcounties)
                 If rbAmat.Checked Then
                     sql = sql4 & " and [fcc_en].state='" & Replace(selstate, "'", "''") & "' and [fcc_en].county in (" & strList & ")"
                 Else
@@ -72,8 +72,8 @@ Public Class frmCountySearch
             End If
         ElseIf lbCounty.SelectedItems.Count > 1 Then
             selstate = cboState.SelectedItem
-            words = lbCounty.SelectedItems.Cast(Of String)().ToArray()
-            strList = QuotedList(words)
+            selcounties = lbCounty.SelectedItems.Cast(Of String)().ToArray()
+            strList = QuotedList(selcounties)
             If rbAmat.Checked Then
                 sql = sql4 & " and [fcc_en].state='" & Replace(selstate, "'", "''") & "' and [fcc_en].county in (" & strList & ")"
             Else

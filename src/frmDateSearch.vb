@@ -19,14 +19,14 @@ Public Class frmDateSearch
         ' The county list follows the Name/District choice. Clicking either option refills the
         ' list for the current state.
         If rbName.Checked = True Then
-            PopuloateNames()
+            PopulateNames()
         Else
             PopulateDistrict()
         End If
 
     End Sub
 
-    Private Sub PopuloateNames()
+    Private Sub PopulateNames()
         lbCounty.Items.Clear()
         Dim state As String = cboState.SelectedItem
         ' Doubling single quotes keeps a state name that contains an apostrophe inside the SQL
@@ -43,16 +43,16 @@ Public Class frmDateSearch
         Dim state As String = cboState.SelectedItem
         ' The state is appended straight to DistrictFolder, so that path must end with a
         ' separator. Each file in the state's folder is listed as a district.
-        Dim DataDirectory As String() = System.IO.Directory.GetFiles(Module1.DistrictFolder & state)
+        Dim files As String() = System.IO.Directory.GetFiles(Module1.DistrictFolder & state)
 
-        For Each dInfo In DataDirectory
-            If Not dInfo = "" Then lbCounty.Items.Add(Path.GetFileName(dInfo))
+        For Each districtFile In files
+            If Not districtFile = "" Then lbCounty.Items.Add(Path.GetFileName(districtFile))
         Next
 
     End Sub
 
     Private Sub rbName_Click(sender As Object, e As EventArgs) Handles rbName.Click
-        PopuloateNames()
+        PopulateNames()
     End Sub
 
     Private Sub rbDistrict_Click(sender As Object, e As EventArgs) Handles rbDistrict.Click
@@ -76,9 +76,9 @@ Public Class frmDateSearch
                 sql = "select [fcc_en].call_sign,[fcc_en].entity_name,[fcc_en].first_name,[fcc_en].mi,[fcc_en].last_name,[fcc_en].street_address,[fcc_en].po_box,[fcc_en].city,[fcc_en].county,[fcc_en].state,[fcc_en].zip_code,[fcc_hd].grant_date,[fcc_hd].expired_date,[fcc_hd].effective_date,[fcc_hd].last_action_date, [fcc_hs].history_code from fcc_en, fcc_hd,fcc_hs   where [fcc_en].unique_system_identifier=[fcc_hd].unique_system_identifier and [fcc_en].unique_system_identifier=[fcc_hs].unique_system_identifier and [fcc_hd].license_status='A' and [fcc_en].service = 'GMRS' and [fcc_en].state='" & Replace(state, "'", "''") & "' and [fcc_en].county='" & Replace(county, "'", "''") & "'"
             End If
         ElseIf lbCounty.SelectedItems.Count = 1 And rbDistrict.Checked = True Then
-            Dim county As String = lbCounty.SelectedItem
+            Dim district As String = lbCounty.SelectedItem
             state = cboState.SelectedItem
-            Dim fileData() As String = IO.File.ReadAllLines(Module1.DistrictFolder & state & "\" & county)
+            Dim fileData() As String = IO.File.ReadAllLines(Module1.DistrictFolder & state & "\" & district)
             Dim sData As String = String.Join(",", fileData)
             ' The district file's counties, one a line, limit the search within the state.
             sql = If(rbAmat.Checked, sql1, sql11) & " and [fcc_en].state=@state and instr(',' || @counties || ',', ',' || [fcc_en].county || ',') > 0"

@@ -20,7 +20,7 @@ Public Class frmSetup
     ''' Wired to Click rather than CheckedChanged, so setting Checked in Load does not write back to
     ''' AppSettings.
     ''' </summary>
-    Private Sub cbUTC_CheckedChanged(sender As Object, e As EventArgs) Handles cbUTC.Click
+    Private Sub cbUTC_Click(sender As Object, e As EventArgs) Handles cbUTC.Click
         AppSettings.isUTC = cbUTC.Checked
     End Sub
 

@@ -38,7 +38,7 @@ Public Class frmWebBrowser
         wb1.Navigate(v)
     End Sub
 
-    Private Sub rbHybird_CheckedChanged(sender As Object, e As EventArgs) Handles rbHybird.Click
+    Private Sub rbHybird_Click(sender As Object, e As EventArgs) Handles rbHybird.Click
         vars(3) = "maptype=hybrid"
         Dim v As String = String.Join("&", vars)
         edURL.Text = v

@@ -136,7 +136,7 @@ Public Class LookupTests
                  Dim web = Application.OpenForms.OfType(Of frmWebBrowser).Last
                  Assert.Equal("http://maps.googleapis.com/maps/api/staticmap?center=300+River+Rd+Cincinnati+OH&zoom=16&size=1024x768&maptype=roadmap&markers=color:blue%7Clabel:S%7C300+River+Rd+Cincinnati+OH&sensor=false&key=YOUR_GOOGLE_MAPS_API_KEY", web.edURL.Text)
                  CallPrivate(web, "scrllbar1_Scroll", web.scrllbar1, New ScrollEventArgs(ScrollEventType.ThumbPosition, 12))
-                 Click(web, "rbHybird_CheckedChanged")
+                 Click(web, "rbHybird_Click")
                  Assert.Contains("&zoom=12&size=1024x768&maptype=hybrid&", web.edURL.Text)
                  Click(web, "rbRoadMap_Click")
                  Assert.Contains("&zoom=12&size=1024x768&maptype=roadmap&", web.edURL.Text)

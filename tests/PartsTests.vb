@@ -24,10 +24,10 @@ Public Class PartsTests
                  CloseMessageBoxes()
                  Messages.Clear()
                  ' The server stand-in listens on 127.0.0.1.
-                 Dim ftp As New frmFileDownalod
-                 ftp.Execute("http://127.0.0.1/files/missing.dat", Path.Combine(Path.GetTempPath(), "callsearch-missing.dat"), Nothing)
-                 WaitFor(Function() ftp.finished)
-                 ftp.Dispose()
+                 Dim download As New frmFileDownalod
+                 download.Execute("http://127.0.0.1/files/missing.dat", Path.Combine(Path.GetTempPath(), "callsearch-missing.dat"), Nothing)
+                 WaitFor(Function() download.finished)
+                 download.Dispose()
                  Assert.Contains(Messages, Function(m) m.StartsWith("Download Error"))
              End Sub)
     End Sub

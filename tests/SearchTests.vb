@@ -191,7 +191,7 @@ Public Class SearchTests
                                              grids.Add(s.edGrid.Text)
                                              CallPrivate(s, "rbSM_Click", s.rbKM, EventArgs.Empty)
                                              s.cbUTC.Checked = True
-                                             Click(s, "cbUTC_CheckedChanged")
+                                             Click(s, "cbUTC_Click")
                                              s.Close()
                                          End Sub)
                      f.SetupToolStripMenuItem.PerformClick()
