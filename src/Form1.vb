@@ -411,9 +411,9 @@ Partial Public Class Form1
             If rbAmatuer.Checked Then
                 ' Single quotes are doubled so the input stays inside the SQL string literal. Only
                 ' licences with status 'A' are returned.
-                strsql = "select [fcc_en].[call_sign] from [fcc_en], [fcc_hd] where [fcc_en].unique_system_identifier=[fcc_hd].unique_system_identifier and [fcc_hd].license_status='A' and [fcc_en].service='AMAT' and [fcc_en].call_sign like '" & callsign.Replace("'", "''") & "'"
+                strsql = sql_template2 & callsign.Replace("'", "''") & "'"
             Else
-                strsql = "select [fcc_en].[call_sign] from [fcc_en], [fcc_hd] where [fcc_en].unique_system_identifier=[fcc_hd].unique_system_identifier and [fcc_hd].license_status='A' and [fcc_en].service ='GMRS' and [fcc_en].call_sign like '" & callsign.Replace("'", "''") & "'"
+                strsql = sql_template21 & callsign.Replace("'", "''") & "'"
             End If
 
             Dim dtResult As DataTable
@@ -424,9 +424,9 @@ Partial Public Class Form1
         Else
 
             If rbAmatuer.Checked Then
-                strsql = "select * from [fcc_en],[fcc_am],[fcc_hd] where [fcc_en].unique_system_identifier=[fcc_hd].unique_system_identifier and [fcc_en].unique_system_identifier=[fcc_am].unique_system_identifier and [fcc_hd].license_status='A' and [fcc_en].service='AMAT' and [fcc_en].call_sign='" & callsign.Replace("'", "''") & "'"
+                strsql = sql_template & callsign.Replace("'", "''") & "'"
             Else
-                strsql = "select * from [fcc_en],[fcc_hd] where [fcc_en].unique_system_identifier=[fcc_hd].unique_system_identifier and [fcc_hd].license_status='A' and [fcc_en].service='GMRS' and [fcc_en].call_sign='" & callsign.Replace("'", "''") & "'"
+                strsql = sql_template1 & callsign.Replace("'", "''") & "'"
             End If
 
             Dim dtResult As DataTable
@@ -449,7 +449,7 @@ Partial Public Class Form1
 
                     Dim tempUID As String
                     tempUID = previousData.Rows(0).Item("unique_system_identifier").ToString
-                    strsql = "select * from [fcc_en],[fcc_am],[fcc_hd] where [fcc_en].unique_system_identifier=[fcc_hd].unique_system_identifier and [fcc_en].unique_system_identifier=[fcc_am].unique_system_identifier and [fcc_hd].license_status='A' and [fcc_en].unique_system_identifier='" & tempUID & "'"
+                    strsql = usi_template1 & tempUID & "'"
                     previousData = fccdata.ExecuteQuery(strsql)
 
                     Return previousData
@@ -871,7 +871,7 @@ Partial Public Class Form1
 
     Private Sub FCCULSLinkToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FCCULSLinkToolStripMenuItem.Click
 
-        Dim strlink As String = "http://wireless2.fcc.gov/UlsApp/UlsSearch/license.jsp?licKey=" + ULS
+        Dim strlink As String = ULSLink + ULS
         Process.Start(strlink)
     End Sub
 
@@ -881,7 +881,7 @@ Partial Public Class Form1
     Private Sub LookupQRZToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LookupQRZToolStripMenuItem.Click
         ' CurrentCallsign comes from the last displayed record. Before any record, VB's & treats
         ' Nothing as an empty string.
-        System.Diagnostics.Process.Start("http://www.qrz.com/db/" & CurrentCallsign)
+        System.Diagnostics.Process.Start(QRZLink & CurrentCallsign)
     End Sub
 
     Private Sub GootleMapsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GootleMapsToolStripMenuItem.Click
@@ -1024,12 +1024,12 @@ Partial Public Class Form1
                     ElseIf DistType = TDistType.SM Then
                         ' 1 km = 0.621371192 statute miles, so 100 km shows as 62 SM. CInt rounds
                         ' to the nearest whole number.
-                        Dim miles As Double = Dist * 0.621371192
+                        Dim miles As Double = Dist * KMSM
                         cdnedDistance.Text = CInt(miles).ToString
                         lblDistance_cdn.Text = "Distance (SM)"
                     Else
                         ' 1 km = 0.539956803 nautical miles, so 100 km shows as 54 NM.
-                        Dim nm As Double = Dist * 0.539956803
+                        Dim nm As Double = Dist * KMNM
                         cdnedDistance.Text = CInt(nm).ToString
                         lblDistance_cdn.Text = "Distance (NM)"
                     End If
@@ -1161,12 +1161,12 @@ Partial Public Class Form1
                     lblDistance.Text = "Distance (KM)"
                 ElseIf DistType = TDistType.SM Then
                     ' Same conversion as the Canadian display: 100 km shows as 62 SM.
-                    Dim miles As Double = Dist * 0.621371192
+                    Dim miles As Double = Dist * KMSM
                     edDistance.Text = CInt(miles).ToString
                     lblDistance.Text = "Distance (SM)"
                 Else
                     ' 100 km shows as 54 NM.
-                    Dim nm As Double = Dist * 0.539956803
+                    Dim nm As Double = Dist * KMNM
                     edDistance.Text = CInt(nm).ToString
                     lblDistance.Text = "Distance (NM)"
                 End If
