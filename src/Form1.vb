@@ -416,10 +416,7 @@ Partial Public Class Form1
                 strsql = sql_template21 & callsign.Replace("'", "''") & "'"
             End If
 
-            Dim dtResult As DataTable
-            dtResult = fccdata.ExecuteQuery(strsql)
-
-            Return dtResult
+            Return fccdata.ExecuteQuery(strsql)
 
         Else
 
@@ -475,10 +472,7 @@ Partial Public Class Form1
 
         strsql = "select * from canada where callsign='" & callsign.Replace("'", "''") & "'"
 
-        Dim dtResult As DataTable
-        dtResult = fccdata.ExecuteQuery(strsql)
-
-        Return dtResult
+        Return fccdata.ExecuteQuery(strsql)
 
     End Function
 
@@ -1002,7 +996,7 @@ Partial Public Class Form1
                 ' the Canadian forward sortation area. A code shorter than three characters makes
                 ' Substring throw. Quotes are doubled to keep the value inside the SQL string
                 ' literal.
-                q2 = "select latitude,longitude,county from zipcodes where zip='" & ZipCode.ToString.Substring(0, 3).Replace("'", "''") & "'"
+                q2 = "select latitude,longitude,county from zipcodes where zip='" & ZipCode.Substring(0, 3).Replace("'", "''") & "'"
                 Dim ddr As DataTable
                 ddr = postaldata.ExecuteQuery(q2)
 

@@ -282,7 +282,7 @@ Public Class MaidenheadLocator
         M = CDbl(Min)
         'S
         s = CDbl(Sec)
-        If CStr(d) = "S" Or CStr(d) = "W" Then nSign = -1
+        If d = "S"c Or d = "W"c Then nSign = -1
         DMStoReal = ((D1 + ((M + (s / 60)) / 60)) * nSign)
     End Function
 

@@ -62,9 +62,7 @@ Module Module1
     End Sub
 
     Function TitleCase(s As String) As String
-        Dim cultInfo As CultureInfo = CultureInfo.CurrentCulture
-        Dim txtInfo As TextInfo = cultInfo.TextInfo
-        Return txtInfo.ToTitleCase(s.ToLower)
+        Return CultureInfo.CurrentCulture.TextInfo.ToTitleCase(s.ToLower)
     End Function
     Function ConvertClass(ID As String) As String
         Select Case ID

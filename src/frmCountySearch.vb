@@ -63,7 +63,7 @@ Public Class frmCountySearch
                 ' A district file holds one county name per line. Its file name is what the list
                 ' shows.
                 districtcounties = File.ReadAllLines(DistrictFolder & selstate & "\" & seldistrict)
-                strList = "" : strList = QuotedList(districtcounties)
+                strList = QuotedList(districtcounties)
                 If rbAmat.Checked Then
                     sql = sql4 & " and [fcc_en].state='" & Replace(selstate, "'", "''") & "' and [fcc_en].county in (" & strList & ")"
                 Else

@@ -12,8 +12,7 @@ Public Class frmSetup
             Case Else
                 rbKM.Checked = True
         End Select
-        Dim grid As String = MaidenheadLocator.LatLongToLocator(AppSettings.Latitude, AppSettings.Longitude)
-        edGrid.Text = grid
+        edGrid.Text = MaidenheadLocator.LatLongToLocator(AppSettings.Latitude, AppSettings.Longitude)
     End Sub
 
     ''' <summary>
@@ -32,9 +31,7 @@ Public Class frmSetup
     End Sub
 
     Private Sub btnGrid2Geo_Click(sender As Object, e As EventArgs) Handles btnGrid2Geo.Click
-        Dim grid As String = edGrid.Text
-        Dim ll As New MaidenheadLocator.LatLong
-        ll = MaidenheadLocator.LocatorToLatLong(grid)
+        Dim ll As MaidenheadLocator.LatLong = MaidenheadLocator.LocatorToLatLong(edGrid.Text)
         edLatitude.Text = ll.Lat.ToString("0.000000")
         edLongitude.Text = ll.Long.ToString("0.000000")
         AppSettings.Latitude = ll.Lat
@@ -77,8 +74,7 @@ Public Class frmSetup
                 Dim row As DataRow = dt.Rows(0)
                 ll.Lat = row("Latitude")
                 ll.Long = row("Longitude")
-                Dim grid As String = MaidenheadLocator.LatLongToLocator(ll)
-                edGrid.Text = grid
+                edGrid.Text = MaidenheadLocator.LatLongToLocator(ll)
                 edLatitude.Text = ll.Lat.ToString("0.000000")
                 edLongitude.Text = ll.Long.ToString("0.000000")
                 AppSettings.Latitude = ll.Lat

@@ -22,12 +22,11 @@ Public Class frmWebBrowser
     End Sub
 
     Private Sub scrllbar1_Scroll(sender As Object, e As ScrollEventArgs) Handles scrllbar1.Scroll
-        Dim v As String = e.NewValue.ToString
         ' Position 1 of the '&'-split URL is assumed to hold the zoom field.
-        vars(1) = "zoom=" + v
-        Dim v1 As String = String.Join("&", vars)
-        edURL.Text = v1
-        wb1.Navigate(v1)
+        vars(1) = "zoom=" + e.NewValue.ToString
+        Dim v As String = String.Join("&", vars)
+        edURL.Text = v
+        wb1.Navigate(v)
     End Sub
 
     Private Sub rbRoadMap_Click(sender As Object, e As EventArgs) Handles rbRoadMap.Click
