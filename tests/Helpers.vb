@@ -123,8 +123,11 @@ Public Module Helpers
         AddHandler timer.Tick, Sub()
                                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
                                        If f.GetType.Name = "MessageBoxForm" Then
+                                           ' A box closed before it is up stays open, so it is closed again on the next
+                                           ' tick; Tag keeps it from being recorded twice.
                                            Dim text = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
-                                           Messages.Add(f.Text & ": " & If(text Is Nothing, "", CStr(text.GetValue(f))))
+                                           If f.Tag Is Nothing Then Messages.Add(f.Text & ": " & If(text Is Nothing, "", CStr(text.GetValue(f))))
+                                           f.Tag = True
                                            f.Close()
                                        End If
                                    Next
