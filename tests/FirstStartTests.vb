@@ -1,8 +1,8 @@
-''' <summary>J1, J2, J24 and J25: the program's start, later starts, Update Data and the update check.</summary>
+''' <summary>The program's start, later starts, Update Data and the update check.</summary>
 Public Class FirstStartTests
 
     <Fact>
-    Public Sub J1_FirstStartDownloadsAndLoadsEverything()
+    Public Sub FirstStartDownloadsAndLoadsEverything()
         OnUi(Sub()
                  Dim f = Main()
                  For Each folder In {"AMAT", "CADN", "GMRS", "Districts\OH", "Districts\IN", "Districts\TX"}
@@ -31,7 +31,7 @@ Public Class FirstStartTests
     End Sub
 
     <Fact>
-    Public Sub J2_LaterStartLeavesFilledTablesAlone()
+    Public Sub LaterStartLeavesFilledTablesAlone()
         OnUi(Sub()
                  Dim f = Main()
                  Dim opened As Boolean = False
@@ -64,7 +64,7 @@ Public Class FirstStartTests
     End Sub
 
     <Fact>
-    Public Sub J24_UpdateDataKeepsABackupAndLoadsAgain()
+    Public Sub UpdateDataKeepsABackupAndLoadsAgain()
         OnUi(Sub()
                  Dim f = Main()
                  CloseMessageBoxes()
@@ -79,7 +79,7 @@ Public Class FirstStartTests
     End Sub
 
     <Fact>
-    Public Sub J25_UpdateLabelFollowsThePublishedVersion()
+    Public Sub UpdateLabelFollowsThePublishedVersion()
         OnUi(Sub()
                  Dim f = Main()
                  Dim versionFile As String = Environment.GetEnvironmentVariable("CALLSEARCH_VERSION_FILE")

@@ -1,4 +1,4 @@
-''' <summary>J4-J9 and J21-J23: callsign lookups in the main window and the links built from them.</summary>
+''' <summary>Callsign lookups in the main window and the links built from them.</summary>
 Public Class LookupTests
 
     ''' <summary>Types the callsign and presses Search, with home in Columbus, Ohio (43215).</summary>
@@ -14,7 +14,7 @@ Public Class LookupTests
     End Function
 
     <Fact>
-    Public Sub J4_AmateurRecordWithLocationDistanceAndGmrsCallsign()
+    Public Sub AmateurRecordWithLocationDistanceAndGmrsCallsign()
         OnUi(Sub()
                  Try
                      DistType = TDistType.KM
@@ -46,7 +46,7 @@ Public Class LookupTests
     End Sub
 
     <Fact>
-    Public Sub J5_WildcardsListSeveralAndShowOne()
+    Public Sub WildcardsListSeveralAndShowOne()
         OnUi(Sub()
                  Dim f = Search("W8*")
                  Assert.Equal({"W8ABC", "W8CIN", "W8CLB"}, f.cboResults.Items.Cast(Of String).ToArray)
@@ -59,7 +59,7 @@ Public Class LookupTests
     End Sub
 
     <Fact>
-    Public Sub J6_PreviousCallsignFindsTheCurrentLicence()
+    Public Sub PreviousCallsignFindsTheCurrentLicence()
         OnUi(Sub()
                  Dim f = Search("KD8XYZ")
                  Assert.Equal("K8DEF|KD8XYZ", f.edCallsign.Text & "|" & f.edPreviousCall.Text)
@@ -83,7 +83,7 @@ Public Class LookupTests
     End Sub
 
     <Fact>
-    Public Sub J7_GmrsRecordWithAmateurCallsign()
+    Public Sub GmrsRecordWithAmateurCallsign()
         OnUi(Sub()
                  Dim f = Search("WRAB123", True)
                  Assert.Equal("WRAB123|Robert T Brown|Amateur Callsign|N8GHI", String.Join("|", f.edCallsign.Text, f.edName.Text, f.lblOtherCall.Text, f.edOtherCall.Text))
@@ -93,7 +93,7 @@ Public Class LookupTests
     End Sub
 
     <Fact>
-    Public Sub J8_CanadianRecordWithClubBlockAndLocation()
+    Public Sub CanadianRecordWithClubBlockAndLocation()
         OnUi(Sub()
                  Dim f = Search("VE7RAC")
                  Assert.Same(f.TabCDN, f.TabControl1.TabPages(0))
@@ -108,7 +108,7 @@ Public Class LookupTests
     End Sub
 
     <Fact>
-    Public Sub J9_OtherPrefixesAreNotAvailable()
+    Public Sub OtherPrefixesAreNotAvailable()
         OnUi(Sub()
                  Messages.Clear()
                  Search("G4ABC")
@@ -118,7 +118,7 @@ Public Class LookupTests
     End Sub
 
     <Fact>
-    Public Sub J21_J22_BrowserLinksUseTheRecordShown()
+    Public Sub BrowserLinksUseTheRecordShown()
         OnUi(Sub()
                  Dim f = Search("K8DEF")
                  Dim field = Function(name As String) CStr(GetType(Form1).GetField(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(f))
@@ -129,7 +129,7 @@ Public Class LookupTests
     End Sub
 
     <Fact>
-    Public Sub J23_MapAddressWithZoomAndMapType()
+    Public Sub MapAddressWithZoomAndMapType()
         OnUi(Sub()
                  Dim f = Search("W8CIN")
                  f.GootleMapsToolStripMenuItem.PerformClick()

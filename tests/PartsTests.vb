@@ -1,4 +1,4 @@
-''' <summary>J3, J20, J26, J27 and the parts the start rests on: sun times and the download dialog.</summary>
+''' <summary>The clock, colours, window position, About, and the parts the start rests on: sun times and the download dialog.</summary>
 Public Class PartsTests
 
     <Fact>
@@ -33,7 +33,7 @@ Public Class PartsTests
     End Sub
 
     <Fact>
-    Public Sub J3_ClockShowsLocalOrUtcAsSet()
+    Public Sub ClockShowsLocalOrUtcAsSet()
         OnUi(Sub()
                  Dim f = Main()
                  Try
@@ -53,7 +53,7 @@ Public Class PartsTests
     End Sub
 
     <Fact>
-    Public Sub J2_J27_WindowComesBackWhereItClosed()
+    Public Sub WindowComesBackWhereItClosed()
         OnUi(Sub()
                  Main()
                  Dim f As New Form1
@@ -74,7 +74,7 @@ Public Class PartsTests
     End Sub
 
     <Fact>
-    Public Sub J20_ChosenColourIsSavedAndUsedByTheForms()
+    Public Sub ChosenColourIsSavedAndUsedByTheForms()
         OnUi(Sub()
                  Dim f = Main()
                  Dim before As Color = AppSettings.BackColor
@@ -107,7 +107,7 @@ Public Class PartsTests
     End Sub
 
     <Fact>
-    Public Sub J26_AboutShowsVersionAndOs()
+    Public Sub AboutShowsVersionAndOs()
         OnUi(Sub()
                  Dim shown As String = ""
                  Answer(Of AboutBox)(Sub(a)

@@ -1,4 +1,4 @@
-''' <summary>J10-J19: the Search menu's forms, the results table, its export, and Setup.</summary>
+''' <summary>The Search menu's forms, the results table, its export, and Setup.</summary>
 Public Class SearchTests
 
     Private Shared Function Rows(dgv As DataGridView) As String
@@ -25,7 +25,7 @@ Public Class SearchTests
     End Function
 
     <Fact>
-    Public Sub J10_ZipCodeSearch()
+    Public Sub ZipCodeSearch()
         OnUi(Sub()
                  Dim f = Main()
                  Assert.Equal("W8ABC Total Records: 1", Query(f.ZipCodeToolStripMenuItem, "43215"))
@@ -36,7 +36,7 @@ Public Class SearchTests
     End Sub
 
     <Fact>
-    Public Sub J11_LastNameSearch()
+    Public Sub LastNameSearch()
         OnUi(Sub()
                  Dim f = Main()
                  Assert.Equal("N8GHI,N8LAK Total Records: 2", Query(f.NameToolStripMenuItem, "b%"))
@@ -45,14 +45,14 @@ Public Class SearchTests
     End Sub
 
     <Fact>
-    Public Sub J12_CitySearch()
+    Public Sub CitySearch()
         OnUi(Sub()
                  Assert.Equal("K8DEF,W8ABC Total Records: 2", Query(Main().CityToolStripMenuItem, "columbus"))
              End Sub)
     End Sub
 
     <Fact>
-    Public Sub J13_CountySearchByNameSeveralDistrictAndExport()
+    Public Sub CountySearchByNameSeveralDistrictAndExport()
         OnUi(Sub()
                  Dim f = Main()
                  Dim csv As String = PublicFolder & "county.csv"
@@ -92,7 +92,7 @@ Public Class SearchTests
     End Sub
 
     <Fact>
-    Public Sub J14_DateSearchesByCountyNameAndDistrict()
+    Public Sub DateSearchesByCountyNameAndDistrict()
         OnUi(Sub()
                  Dim f = Main()
                  Dim results As New List(Of String)
@@ -127,7 +127,7 @@ Public Class SearchTests
     End Sub
 
     <Fact>
-    Public Sub J15_CanadaSurnameOrClubSearch()
+    Public Sub CanadaSurnameOrClubSearch()
         OnUi(Sub()
                  Dim f = Main()
                  Assert.Equal("VA3ABC Total Records: 1", Query(f.LastNameToolStripMenuItem, "doe"))
@@ -135,21 +135,21 @@ Public Class SearchTests
     End Sub
 
     <Fact>
-    Public Sub J16_CanadaCitySearch()
+    Public Sub CanadaCitySearch()
         OnUi(Sub()
                  Assert.Equal("VA3ABC,VE3TOR Total Records: 2", Query(Main().CityToolStripMenuItem1, "toronto"))
              End Sub)
     End Sub
 
     <Fact>
-    Public Sub J17_CanadaPostalCodeSearch()
+    Public Sub CanadaPostalCodeSearch()
         OnUi(Sub()
                  Assert.Equal("VA3ABC,VE3TOR Total Records: 2", Query(Main().PostalCodeToolStripMenuItem, "m5v%"))
              End Sub)
     End Sub
 
     <Fact>
-    Public Sub J18_ResultsExportToCsv()
+    Public Sub ResultsExportToCsv()
         OnUi(Sub()
                  Dim f = Main()
                  Dim csv As String = PublicFolder & "results.csv"
@@ -169,7 +169,7 @@ Public Class SearchTests
     End Sub
 
     <Fact>
-    Public Sub J19_SetupLocationUnitAndUtc()
+    Public Sub SetupLocationUnitAndUtc()
         OnUi(Sub()
                  Dim f = Main()
                  Dim grids As New List(Of String)
