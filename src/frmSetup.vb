@@ -31,7 +31,13 @@ Public Class frmSetup
     End Sub
 
     Private Sub btnGrid2Geo_Click(sender As Object, e As EventArgs) Handles btnGrid2Geo.Click
-        Dim ll As MaidenheadLocator.LatLong = MaidenheadLocator.LocatorToLatLong(edGrid.Text)
+        Dim ll As MaidenheadLocator.LatLong
+        Try
+            ll = MaidenheadLocator.LocatorToLatLong(edGrid.Text)
+        Catch ex As FormatException
+            MessageBox.Show(Me, ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return
+        End Try
         edLatitude.Text = ll.Lat.ToString("0.000000")
         edLongitude.Text = ll.Long.ToString("0.000000")
         AppSettings.Latitude = ll.Lat

@@ -183,6 +183,10 @@ Public Class SearchTests
                                              s.edLatitude.Text = "north"
                                              Click(s, "btnGeo2Grid_Click")
                                              grids.Add(s.edGrid.Text)
+                                             ' A grid that fails the locator check: a message, the location kept.
+                                             s.edGrid.Text = "ZZ99"
+                                             Click(s, "btnGrid2Geo_Click")
+                                             grids.Add(s.edLatitude.Text & " " & AppSettings.Latitude.ToString("0.0000"))
                                              s.edGrid.Text = "EM79RC"
                                              Click(s, "btnGrid2Geo_Click")
                                              s.edLatitude.Text = "41.5051"
@@ -199,8 +203,9 @@ Public Class SearchTests
                      ' windows from the finalizer thread.
                      GC.Collect()
                      GC.WaitForPendingFinalizers()
-                     Assert.Equal({"FN25DK 45.421500 45.4215", "FN25DK", "EN91DM"}, grids)
+                     Assert.Equal({"FN25DK 45.421500 45.4215", "FN25DK", "north 45.4215", "EN91DM"}, grids)
                      Assert.Contains(Messages, Function(m) m.StartsWith("Error: ") And m.Contains("north"))
+                     Assert.Contains("Error: Invalid locator format", Messages)
                      Assert.Equal("39.104167 -84.541667", AppSettings.Latitude.ToString("0.000000") & " " & AppSettings.Longitude.ToString("0.000000"))
                      ' Home sun times recomputed on close, now in UTC: Cincinnati's sunrise is between
                      ' 10:00 and 12:59 UTC all year (06:00 to 08:59 local).
