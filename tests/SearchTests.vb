@@ -199,7 +199,7 @@ Public Class SearchTests
                                              s.Close()
                                          End Sub)
                      f.SetupToolStripMenuItem.PerformClick()
-                     ' The closed Setup, owner of that message, is let go without touching its
+                     ' The closed Setup, owner of those messages, is let go without touching its
                      ' windows from the finalizer thread.
                      GC.Collect()
                      GC.WaitForPendingFinalizers()
